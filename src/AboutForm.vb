@@ -25,7 +25,7 @@ Public NotInheritable Class AboutForm
             Me.ProductLabel.Text = My.Application.Info.ProductName
             Me.VersionLabel.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
             Me.CopyrightLabel.Text = My.Application.Info.Copyright
-            Me.Icon = My.Forms.MainForm.Icon
+            Me.Icon = My.Forms.HashForm.Icon
         Catch
         End Try
     End Sub

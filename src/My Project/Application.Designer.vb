@@ -1,0 +1,27 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+  ''' <summary>
+  ''' Starts the program: HashForm is the main form, and My.Settings is saved on exit
+  ''' </summary>
+  Partial Friend Class MyApplication
+
+    <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+    Public Sub New()
+      MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+      Me.IsSingleInstance = False
+      Me.EnableVisualStyles = True
+      Me.SaveMySettingsOnExit = True
+      Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+    End Sub
+
+    <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+    Protected Overrides Sub OnCreateMainForm()
+      Me.MainForm = Global.My.MyProject.Forms.HashForm
+    End Sub
+
+  End Class
+
+End Namespace
