@@ -82,11 +82,10 @@ Public Class JobTests
   Public Sub Drop_HashesDroppedFilesAndSkipsFolders()
     Dim l_sAbc As String = TempFile("abc.txt", "abc")
     Using l_oForm As HashForm = OpenWindow()
-      Dim l_oData As New DataObject(DataFormats.FileDrop, {l_sAbc, Path.GetDirectoryName(l_sAbc)})
-      Dim l_oEnter As New DragEventArgs(l_oData, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+      Dim l_oEnter As New DragEventArgs(New DataObject(DataFormats.FileDrop, {l_sAbc}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
       Raise(l_oForm, "OnDragEnter", l_oEnter)
       Assert.Equal(DragDropEffects.Copy, l_oEnter.Effect)
-      Raise(l_oForm, "OnDragDrop", New DragEventArgs(l_oData, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+      Drop(l_oForm, l_sAbc, Path.GetDirectoryName(l_sAbc))
       Assert.Equal(Md5Abc, l_oForm.MainTextBox.Text)
       Assert.Equal(StringResolver.GetString(-1964308556), l_oForm.StatusLabel.Text)
     End Using
@@ -118,7 +117,7 @@ Public Class JobTests
   Public Sub Save_StopsAtTheHiddenFilterWithTheCodesOwnMessage()
     Using l_oForm As HashForm = OpenWindow()
       Dim l_oMessages = Answer(AddressOf l_oForm.SaveMenuItem.PerformClick)
-      Assert.StartsWith(": " & StringResolver.GetString(-1964310158), Assert.Single(l_oMessages).Substring(l_oMessages(0).IndexOf(":"c)))
+      Assert.Contains(": " & StringResolver.GetString(-1964310158), Assert.Single(l_oMessages))
     End Using
   End Sub
 

@@ -91,10 +91,9 @@ Public Class OutputTests
   Public Sub Load_ReportsASavedTypeOutOfRange()
     My.MySettings.Default.HashType = 9
     Try
-      Dim l_oForm As New HashForm()
-      Using l_oForm
+      Using l_oForm As New HashForm()
         Dim l_oMessages = Answer(AddressOf l_oForm.Show)
-        Assert.StartsWith(StringResolver.GetString(-1964308532), Assert.Single(l_oMessages).Split({": "}, 2, StringSplitOptions.None)(1))
+        Assert.Contains(": " & StringResolver.GetString(-1964308532), Assert.Single(l_oMessages))
       End Using
     Finally
       My.MySettings.Default.HashType = 0
