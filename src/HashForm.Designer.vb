@@ -151,6 +151,7 @@ Partial Class HashForm
         '
         'StatusBar
         '
+        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabel})
         Me.StatusBar.Location = New System.Drawing.Point(0, 480)
         Me.StatusBar.Name = StringResolver.GetString(-1964310299)
         Me.StatusBar.Size = New System.Drawing.Size(824, 22)

@@ -74,6 +74,7 @@ Public Class JobTests
     Using l_oForm As HashForm = OpenWindow()
       Answer(AddressOf l_oForm.OpenPathMenuItem.PerformClick, TypeIn(l_sAbc))
       Assert.Equal(Md5Abc, l_oForm.MainTextBox.Text)
+      Assert.Contains(l_oForm.StatusLabel, l_oForm.StatusBar.Items.Cast(Of ToolStripItem)())
       Assert.Equal(StringResolver.GetString(-1964308556), l_oForm.StatusLabel.Text)
     End Using
   End Sub
