@@ -371,9 +371,9 @@ Public NotInheritable Class HashForm
             l_sHash = l_sHash.ToLower()
           End If
 
-          ' A separator goes before each appended hash unless the caret is at the start, so the
-          ' first hash in an empty box has none.
-          If Me.MainTextBox.SelectionStart > 0 Then
+          ' A separator goes before each appended hash unless the box is empty, so the first hash
+          ' in an empty box has none.
+          If Me.MainTextBox.TextLength > 0 Then
             Me.MainTextBox.AppendText(StringResolver.GetString(-1964308962))
           End If
           Me.MainTextBox.AppendText(l_sHash)

@@ -44,10 +44,10 @@ Module HashHelper
             Using fs As New IO.FileStream([Input], IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Using cr As New System.Security.Cryptography.SHA1Managed()
                     ' A positive size hashes only the first size bytes. For example, a size of
-                    ' 1024 hashes bytes 0 to 1023 of the file.
+                    ' 1024 hashes bytes 0 to 1023 of the file, or all of a shorter file.
                     If size > 0 Then
                         Dim mBuffer(size) As Byte
-                        fs.Read(mBuffer, 0, size)
+                        size = fs.Read(mBuffer, 0, size)
                         hash = cr.ComputeHash(mBuffer, 0, size)
                     Else
                         hash = cr.ComputeHash(fs)
@@ -79,7 +79,7 @@ Module HashHelper
                 Using cr As New System.Security.Cryptography.SHA256Managed()
                     If size > 0 Then
                         Dim mBuffer(size) As Byte
-                        fs.Read(mBuffer, 0, size)
+                        size = fs.Read(mBuffer, 0, size)
                         hash = cr.ComputeHash(mBuffer, 0, size)
                     Else
                         hash = cr.ComputeHash(fs)
@@ -109,7 +109,7 @@ Module HashHelper
                 Using cr As New System.Security.Cryptography.SHA512Managed()
                     If size > 0 Then
                         Dim mBuffer(size) As Byte
-                        fs.Read(mBuffer, 0, size)
+                        size = fs.Read(mBuffer, 0, size)
                         hash = cr.ComputeHash(mBuffer, 0, size)
                     Else
                         hash = cr.ComputeHash(fs)
@@ -139,7 +139,7 @@ Module HashHelper
                 Using cr As New System.Security.Cryptography.SHA384Managed()
                     If size > 0 Then
                         Dim mBuffer(size) As Byte
-                        fs.Read(mBuffer, 0, size)
+                        size = fs.Read(mBuffer, 0, size)
                         hash = cr.ComputeHash(mBuffer, 0, size)
                     Else
                         hash = cr.ComputeHash(fs)
@@ -170,7 +170,7 @@ Module HashHelper
                 System.Security.Cryptography.MD5.Create()
                 If size > 0 Then
                     Dim mBuffer(size) As Byte
-                    fs.Read(mBuffer, 0, size)
+                    size = fs.Read(mBuffer, 0, size)
                     hash = cr.ComputeHash(mBuffer, 0, size)
                 Else
                     hash = cr.ComputeHash(fs)

@@ -21,8 +21,9 @@ Public Class HashHelperTests
   <InlineData(2)>
   <InlineData(3)>
   <InlineData(4)>
-  Public Sub ASize_HashesOnlyTheFilesFirstBytes(p_iType As Integer)
+  Public Sub ASize_HashesOnlyTheFilesFirstBytes_OrAllOfAShorterFile(p_iType As Integer)
     Assert.Equal(HashHelper.ComputeTextHash("abc", p_iType), HashHelper.ComputeFileHash(p_iType, TempFile("abcdef.txt", "abcdef"), 3))
+    Assert.Equal(HashHelper.ComputeTextHash("abc", p_iType), HashHelper.ComputeFileHash(p_iType, TempFile("abc.txt", "abc"), 10))
   End Sub
 
   <Fact>

@@ -40,6 +40,9 @@ Public Class OutputTests
       l_oForm.AddTopMenuItem.PerformClick()
       Drop(l_oForm, l_sAbc, l_sHello)
       Assert.Equal({"5d41402abc4b2a76b9719d911017c592", "900150983cd24fb0d6963f7d28e17f72"}, OutputLines(l_oForm))
+      l_oForm.InputTextBox.Text = "abc"
+      l_oForm.ConvertButton.PerformClick()
+      Assert.Equal({"5d41402abc4b2a76b9719d911017c592", "900150983cd24fb0d6963f7d28e17f72", "900150983cd24fb0d6963f7d28e17f72"}, OutputLines(l_oForm))
     End Using
   End Sub
 
