@@ -19,9 +19,9 @@ Public NotInheritable Class AboutForm
         ' Any failure while filling the labels is ignored, so the designer texts stay on the form.
         Try
             ' An empty Title falls back to the assembly name with any extension removed.
-            Dim _X As String = If(My.Application.Info.Title <> String.Empty, My.Application.Info.Title,
-                                  Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName))
-            Me.Text = String.Format("About {0}", _X)
+            Dim appTitle As String = If(My.Application.Info.Title <> String.Empty, My.Application.Info.Title,
+                                         Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName))
+            Me.Text = String.Format("About {0}", appTitle)
             Me.ProductLabel.Text = My.Application.Info.ProductName
             Me.VersionLabel.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
             Me.CopyrightLabel.Text = My.Application.Info.Copyright
@@ -39,7 +39,7 @@ Public NotInheritable Class AboutForm
     ''' </summary>
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">The <see cref="EventArgs" /> instance containing the event data.</param>
-    Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
         ' OkButton is also the form's CancelButton, so Esc closes the dialog as well.
         Me.Close()
     End Sub
@@ -60,12 +60,12 @@ Public NotInheritable Class AboutForm
     ''' </summary>
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">The <see cref="EventArgs" /> instance containing the event data.</param>
-    Private Sub pic_Icon_Click(sender As Object, e As EventArgs) Handles LogoPictureBox.Click
+    Private Sub LogoPictureBox_Click(sender As Object, e As EventArgs) Handles LogoPictureBox.Click
         ' The logo and the link label open the same page.
         Me.OpenGithub()
     End Sub
 
-    Private Sub Lbl_Link_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles WebsiteLink.LinkClicked
+    Private Sub WebsiteLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles WebsiteLink.LinkClicked
         Me.OpenGithub()
     End Sub
 
