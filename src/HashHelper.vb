@@ -196,68 +196,68 @@ Module HashHelper
     ''' <returns>String.</returns>
     Public Function ComputeCrc32([Input] As String) As String
 
-        Dim _s As String = String.Empty
+        Dim crcText As String = String.Empty
 
         Try
             Using fs As New IO.FileStream([Input], IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
                 ' &HFFFFFFFF as an Integer is -1, with all bits set, which is the CRC-32 starting
                 ' value.
-                Dim Value As Integer = &HFFFFFFFF
+                Dim crc As Integer = &HFFFFFFFF
                 Dim bytesRead As Integer
 
                 Dim length As Integer = &H1000
-                Dim b(4096) As Byte
+                Dim buffer(length) As Byte
 
                 ' The file is read in 4096-byte blocks. An empty file skips the loop and gives Not
                 ' -1 = 0, shown as "0".
-                bytesRead = fs.Read(b, 0, length)
+                bytesRead = fs.Read(buffer, 0, length)
 
                 Dim table(256) As Integer
-                Dim temp1 As Integer = &HEDB88320
+                Dim poly As Integer = &HEDB88320
 
                 For i As Integer = 0 To 255
 
-                    Dim temp2 As Integer = i
+                    Dim entry As Integer = i
 
                     For a As Integer = 8 To 1 Step -1
 
-                        If ((temp2 And &H1) <> 0) Then
+                        If ((entry And &H1) <> 0) Then
                             ' Integer is signed, so this emulates an unsigned right shift by one.
                             ' The low bit is cleared so the division is exact, and the mask clears
                             ' the sign bit that a negative value would carry.
-                            temp2 = CInt(((temp2 And &HFFFFFFFE) \ 2) And &H7FFFFFFF)
-                            temp2 = CInt(temp2 Xor temp1)
+                            entry = ((entry And &HFFFFFFFE) \ 2) And &H7FFFFFFF
+                            entry = entry Xor poly
                         Else
-                            temp2 = CInt(((temp2 And &HFFFFFFFE) \ 2) And &H7FFFFFFF)
+                            entry = ((entry And &HFFFFFFFE) \ 2) And &H7FFFFFFF
                         End If
 
                     Next a
 
-                    table(i) = temp2
+                    table(i) = entry
 
                 Next
 
                 Do While bytesRead > 0
 
                     For i As Integer = 0 To (bytesRead - 1)
-                        Dim index As Integer = (Value And &HFF) Xor b(i)
+                        Dim index As Integer = (crc And &HFF) Xor buffer(i)
                         ' This is the same unsigned shift by eight bits. Clearing the low byte
                         ' keeps the division exact, and the mask drops the sign-extended top byte.
-                        Value = CInt(((Value And &HFFFFFF00) \ &H100) And &HFFFFFF)
-                        Value = CInt(Value Xor table(index))
+                        crc = ((crc And &HFFFFFF00) \ &H100) And &HFFFFFF
+                        crc = crc Xor table(index)
                     Next
 
-                    bytesRead = fs.Read(b, 0, length)
+                    bytesRead = fs.Read(buffer, 0, length)
 
                 Loop
 
                 ' The final complement finishes CRC-32. Hex gives uppercase digits without leading
                 ' zeros.
-                _s = Hex(Not Value)
+                crcText = Hex(Not crc)
 
             End Using
 
-            Return _s
+            Return crcText
 
         Catch
             Return "Error!"
@@ -336,18 +336,18 @@ Module HashHelper
 
             table = New UInt32(255) {}
 
-            Dim temp As UInt32 = 0
+            Dim entry As UInt32 = 0
 
             For i As UInt32 = 0 To CUInt(table.Length - 1)
-                temp = i
+                entry = i
                 For j = 8 To 1 Step -1
-                    If (temp And 1) = 1 Then
-                        temp = (temp >> 1) Xor poly
+                    If (entry And 1) = 1 Then
+                        entry = (entry >> 1) Xor poly
                     Else
-                        temp >>= 1
+                        entry >>= 1
                     End If
                 Next
-                table(CInt(i)) = temp
+                table(CInt(i)) = entry
             Next
 
         End Sub
@@ -360,8 +360,8 @@ Module HashHelper
             For i = 0 To bytes.Length - 1
                 ' The low byte of crc XOR the input byte always falls in 0 to 255, a valid table
                 ' index.
-                Dim index As Integer = CInt(((crc) And &HFF) Xor bytes(i))
-                crc = (CUInt(crc) >> 8)
+                Dim index As Integer = CInt((crc And &HFF) Xor bytes(i))
+                crc = crc >> 8
                 crc = crc Xor table(index)
             Next
 
