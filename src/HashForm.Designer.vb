@@ -514,10 +514,8 @@ Partial Class HashForm
     Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
     Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
-    Friend WithEvents ReservedMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFilesMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PlaceholderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UppercaseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddTopMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
