@@ -48,18 +48,16 @@ Public NotInheritable Class HashForm
       Catch
       End Try
 
-      Dim l_oComboBox As ComboBox = Me.HashTypeComboBox
-
       ' Add combo items
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308712))
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308734))
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308682))
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308700))
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308694))
-      l_oComboBox.Items.Add(StringResolver.GetString(-1964308520))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308712))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308734))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308682))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308700))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308694))
+      Me.HashTypeComboBox.Items.Add(StringResolver.GetString(-1964308520))
       ' The stored index must fall within the six items added above. An out-of-range value throws
       ' here, and the outer Catch then skips the remaining UI setup and the command-line files.
-      l_oComboBox.SelectedIndex = l_iHashType
+      Me.HashTypeComboBox.SelectedIndex = l_iHashType
 
       ' Set UI state
       Me.AddTopMenuItem.Checked = l_bAddTop
@@ -263,14 +261,12 @@ Public NotInheritable Class HashForm
 
     Try
 
-      Dim l_oDialog As SaveFileDialog = Me.SaveDialog
-
       ' Setup the dialog
-      l_oDialog.Filter = StringResolver.GetString(-1964308856)
+      Me.SaveDialog.Filter = StringResolver.GetString(-1964308856)
       ' FilterIndex is 1-based, so this selects the first filter entry.
-      l_oDialog.FilterIndex = 1
-      l_oDialog.RestoreDirectory = True
-      l_oDialog.OverwritePrompt = True
+      Me.SaveDialog.FilterIndex = 1
+      Me.SaveDialog.RestoreDirectory = True
+      Me.SaveDialog.OverwritePrompt = True
 
       If Me.SaveDialog.ShowDialog() = DialogResult.OK Then
         ' StreamWriter overwrites an existing file and writes UTF-8 by default.
@@ -433,19 +429,17 @@ Public NotInheritable Class HashForm
 
     Try
 
-      Dim l_oDialog As OpenFileDialog = Me.OpenDialog
-
       ' Setup the dialog
-      l_oDialog.FileName = String.Empty
-      l_oDialog.CheckFileExists = True
-      l_oDialog.CheckPathExists = True
-      l_oDialog.Multiselect = True
+      Me.OpenDialog.FileName = String.Empty
+      Me.OpenDialog.CheckFileExists = True
+      Me.OpenDialog.CheckPathExists = True
+      Me.OpenDialog.Multiselect = True
       ' The dialog result is not checked. FileName was cleared above, so a cancel yields no
       ' FileNames and nothing is reprocessed.
-      l_oDialog.ShowDialog()
+      Me.OpenDialog.ShowDialog()
 
       ' Process each selected file
-      For Each l_sFile As String In l_oDialog.FileNames
+      For Each l_sFile As String In Me.OpenDialog.FileNames
         If l_sFile <> String.Empty Then Me.ProcessFile(l_sFile)
       Next
 
